@@ -245,4 +245,51 @@ Public Class Form1
     Private Sub btnAbout_Click(sender As System.Object, e As System.EventArgs) Handles btnAbout.Click
         About.Show()
     End Sub
+
+    Public Sub Status(state As Integer)
+        If state = 1 Then
+            lblStatus.Text = "Status: Busy"
+            lblStatus.ForeColor = Color.Red
+        Else
+            lblStatus.Text = "Status: Idle "
+            lblStatus.ForeColor = Color.Green
+        End If
+        ' The callers block this thread until their command ends, so the label is painted now.
+        lblStatus.Refresh()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Logs in over SSH, sends the enable password when one is given, then each line of commandargs
+    ''' and command, waiting for the prompt after each. Returns the session's text, or the message
+    ''' of the exception that stopped it.
+    ''' </summary>
+    Public Function Connect(host As String, username As String, password As String, port As String, commandargs() As String, command As String, enablePW As String) As String
+        Dim session As New System.Text.StringBuilder
+        ' A prompt is a line that ends in >, # or $, with an optional space.
+        Dim prompt As New Regex("[>#$] ?$")
+        Dim wait As TimeSpan = TimeSpan.FromSeconds(10)
+        Try
+            Using client As New SshClient(host, CInt(port), username, password)
+                client.Connect()
+                Using shell As ShellStream = client.CreateShellStream("dumb", 80, 24, 800, 600, 4096)
+                    session.Append(shell.Expect(prompt, wait, -1))
+                    If enablePW <> "" Then
+                        shell.WriteLine("enable")
+                        session.Append(shell.Expect(New Regex("Password:"), wait, -1))
+                        shell.WriteLine(enablePW)
+                        session.Append(shell.Expect(prompt, wait, -1))
+                    End If
+                    For Each line As String In commandargs.Concat({command})
+                        shell.WriteLine(line)
+                        session.Append(shell.Expect(prompt, wait, -1))
+                    Next
+                End Using
+                client.Disconnect()
+            End Using
+            Return session.ToString()
+        Catch ex As Exception
+            Return ex.Message
+        End Try
+    End Function
 End Class
