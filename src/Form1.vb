@@ -17,10 +17,10 @@ Public Class Form1
 
     Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         txtUsername.Text = My.Settings.username
-        txtPassword.Text = My.Settings.password
+        txtPassword.Text = Unprotect(My.Settings.password)
         txtHost.Text = My.Settings.host
         txtPort.Text = My.Settings.port
-        txtEnablePW.Text = My.Settings.enablePW
+        txtEnablePW.Text = Unprotect(My.Settings.enablePW)
         ' Saved defaults fill the boxes first; picking a host in the list later overwrites them.
         gethosts()
     End Sub
@@ -40,6 +40,8 @@ Public Class Form1
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            Client.Close()
         End Try
     End Sub
 
@@ -80,11 +82,29 @@ Public Class Form1
     Private Sub btnSave_Click(sender As System.Object, e As System.EventArgs) Handles btnSave.Click
 
         My.Settings.username = txtUsername.Text
-        My.Settings.password = txtPassword.Text
+        My.Settings.password = Protect(txtPassword.Text)
         My.Settings.host = txtHost.Text
         My.Settings.port = txtPort.Text
-        My.Settings.enablePW = txtEnablePW.Text
+        My.Settings.enablePW = Protect(txtEnablePW.Text)
     End Sub
+
+    ''' <summary>
+    ''' The passwords are kept in My.Settings encrypted for the current user (DPAPI), never as plain text.
+    ''' </summary>
+    Private Shared Function Protect(text As String) As String
+        Return Convert.ToBase64String(ProtectedData.Protect(Encoding.UTF8.GetBytes(text), Nothing, DataProtectionScope.CurrentUser))
+    End Function
+
+    ''' <summary>
+    ''' A value saved as plain text by an earlier version, or none, is read as it stands.
+    ''' </summary>
+    Private Shared Function Unprotect(text As String) As String
+        Try
+            Return Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(text), Nothing, DataProtectionScope.CurrentUser))
+        Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is CryptographicException
+            Return text
+        End Try
+    End Function
 
     Private Sub btnVersion_Click(sender As System.Object, e As System.EventArgs) Handles btnVersion.Click
         Status(1)
