@@ -55,7 +55,8 @@ Public Class Form1Tests
         form.lstHosts.SelectedIndex = 0
         form.txtUsername.Text = "admin"
         form.btnSave.PerformClick()
-        Assert.NotEqual({"pw1", "en1"}, {Global.CiscoGUI.My.Settings.password, Global.CiscoGUI.My.Settings.enablePW})
+        Assert.NotEqual("pw1", Global.CiscoGUI.My.Settings.password)
+        Assert.NotEqual("en1", Global.CiscoGUI.My.Settings.enablePW)
         form.Close()
         form = Start(HostsXml(0))
         Assert.Equal({"127.0.0.1", "2201", "admin", "pw1", "en1"},
