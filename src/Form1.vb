@@ -203,7 +203,7 @@ Public Class Form1
                 ' Host elements beyond maxNodes are skipped, and the message is written again for
                 ' each one.
                 If ListCount < maxNodes Then
-                    ParseAuthor(reader, ListCount)
+                    ParseHost(reader, ListCount)
                     ListCount = ListCount + 1
                 Else
                     rtbRedirectConsole.Text = "Max number of devices allowed. Must purchase full version to add more."
@@ -222,11 +222,11 @@ Public Class Form1
      ''' The child elements must appear in exactly this order. ReadToFollowing searches forward
      ''' through the whole document, so a missing element takes the next host's match instead.
      ''' </summary>
-     Public Sub ParseAuthor(ByVal MyReader As XmlReader, x As Integer)
+     Public Sub ParseHost(ByVal MyReader As XmlReader, x As Integer)
         MyReader.ReadToFollowing("host_name")
         Dim AName As String = MyReader.ReadString()
         MyReader.ReadToFollowing("host_ip")
-        Dim AGender As String = MyReader.ReadString()
+        Dim Aip As String = MyReader.ReadString()
         MyReader.ReadToFollowing("host_port")
         Dim Aport As String = MyReader.ReadString()
         MyReader.ReadToFollowing("host_username")
@@ -237,16 +237,16 @@ Public Class Form1
         Dim Aenablepw As String = MyReader.ReadString()
 
         ' Both passwords are masked so they never reach debug output.
-        Debug.Print("Host Type: " & " " & "Host IP: " & AGender & " " & "Host Port: " & Aport & " " & "Host Username: " & Ausername & " " & "Host Password: " & "****" & " " & "Enable PW: " & "****" & vbNewLine)
+        Debug.Print("Host Type: " & " " & "Host IP: " & Aip & " " & "Host Port: " & Aport & " " & "Host Username: " & Ausername & " " & "Host Password: " & "****" & " " & "Enable PW: " & "****" & vbNewLine)
         host_name(x) = AName
-        hosts_ip(x) = AGender
+        hosts_ip(x) = Aip
         hosts_port(x) = Aport
         hosts_username(x) = Ausername
         hosts_password(x) = Apassword
         hosts_enablepw(x) = Aenablepw
 
         ' Items are added in the same order as slot x, so a list position equals an array index.
-        lstHosts.Items.Add(AName & " - " & AGender)
+        lstHosts.Items.Add(AName & " - " & Aip)
     End Sub
 
     Private Sub lstHosts_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles lstHosts.SelectedIndexChanged
