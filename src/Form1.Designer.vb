@@ -23,7 +23,7 @@ Partial Class Form1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnConnect = New System.Windows.Forms.Button()
         Me.rtbRedirectConsole = New System.Windows.Forms.RichTextBox()
         Me.txtUsername = New System.Windows.Forms.TextBox()
         Me.txtPassword = New System.Windows.Forms.TextBox()
@@ -37,7 +37,7 @@ Partial Class Form1
         Me.lblEnablePW = New System.Windows.Forms.Label()
         Me.lblHost = New System.Windows.Forms.Label()
         Me.btnShowInt = New System.Windows.Forms.Button()
-        Me.txtClear = New System.Windows.Forms.Button()
+        Me.btnClear = New System.Windows.Forms.Button()
         Me.btnShowMAC = New System.Windows.Forms.Button()
         Me.btnShowRunning = New System.Windows.Forms.Button()
         Me.btnVlan = New System.Windows.Forms.Button()
@@ -48,14 +48,14 @@ Partial Class Form1
         Me.btnAbout = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
-        'Button1
+        'btnConnect
         '
-        Me.Button1.Location = New System.Drawing.Point(12, 0)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(77, 23)
-        Me.Button1.TabIndex = 1
-        Me.Button1.Text = "Connect"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnConnect.Location = New System.Drawing.Point(12, 0)
+        Me.btnConnect.Name = "btnConnect"
+        Me.btnConnect.Size = New System.Drawing.Size(77, 23)
+        Me.btnConnect.TabIndex = 1
+        Me.btnConnect.Text = "Connect"
+        Me.btnConnect.UseVisualStyleBackColor = True
         '
         'rtbRedirectConsole
         '
@@ -167,14 +167,14 @@ Partial Class Form1
         Me.btnShowInt.Text = "Show Interfaces Status"
         Me.btnShowInt.UseVisualStyleBackColor = True
         '
-        'txtClear
+        'btnClear
         '
-        Me.txtClear.Location = New System.Drawing.Point(612, 398)
-        Me.txtClear.Name = "txtClear"
-        Me.txtClear.Size = New System.Drawing.Size(75, 23)
-        Me.txtClear.TabIndex = 17
-        Me.txtClear.Text = "Clear"
-        Me.txtClear.UseVisualStyleBackColor = True
+        Me.btnClear.Location = New System.Drawing.Point(612, 398)
+        Me.btnClear.Name = "btnClear"
+        Me.btnClear.Size = New System.Drawing.Size(75, 23)
+        Me.btnClear.TabIndex = 17
+        Me.btnClear.Text = "Clear"
+        Me.btnClear.UseVisualStyleBackColor = True
         '
         'btnShowMAC
         '
@@ -262,7 +262,7 @@ Partial Class Form1
         Me.Controls.Add(Me.btnVlan)
         Me.Controls.Add(Me.btnShowRunning)
         Me.Controls.Add(Me.btnShowMAC)
-        Me.Controls.Add(Me.txtClear)
+        Me.Controls.Add(Me.btnClear)
         Me.Controls.Add(Me.btnShowInt)
         Me.Controls.Add(Me.lblHost)
         Me.Controls.Add(Me.lblEnablePW)
@@ -276,7 +276,7 @@ Partial Class Form1
         Me.Controls.Add(Me.txtPassword)
         Me.Controls.Add(Me.txtUsername)
         Me.Controls.Add(Me.rtbRedirectConsole)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnConnect)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "Form1"
         Me.Text = "CiscoGUI"
@@ -284,7 +284,7 @@ Partial Class Form1
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnConnect As System.Windows.Forms.Button
     Friend WithEvents rtbRedirectConsole As System.Windows.Forms.RichTextBox
     Friend WithEvents txtUsername As System.Windows.Forms.TextBox
     Friend WithEvents txtPassword As System.Windows.Forms.TextBox
@@ -298,7 +298,7 @@ Partial Class Form1
     Friend WithEvents lblEnablePW As System.Windows.Forms.Label
     Friend WithEvents lblHost As System.Windows.Forms.Label
     Friend WithEvents btnShowInt As System.Windows.Forms.Button
-    Friend WithEvents txtClear As System.Windows.Forms.Button
+    Friend WithEvents btnClear As System.Windows.Forms.Button
     Friend WithEvents btnShowMAC As System.Windows.Forms.Button
     Friend WithEvents btnShowRunning As System.Windows.Forms.Button
     Friend WithEvents btnVlan As System.Windows.Forms.Button

@@ -45,7 +45,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub btnConnect_Click(sender As System.Object, e As System.EventArgs) Handles btnConnect.Click
 
             Dim commandargs(2) As String
             commandargs(0) = "cd .."
@@ -134,7 +134,7 @@ Public Class Form1
         Status(0)
     End Sub
 
-    Private Sub txtClear_Click(sender As System.Object, e As System.EventArgs) Handles txtClear.Click
+    Private Sub btnClear_Click(sender As System.Object, e As System.EventArgs) Handles btnClear.Click
         rtbRedirectConsole.Clear()
     End Sub
 

@@ -66,7 +66,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub ClearEmptiesTheConsole()
         Dim form As Global.CiscoGUI.Form1 = Start(HostsXml(6))
-        form.txtClear.PerformClick()
+        form.btnClear.PerformClick()
         Assert.Equal("", form.rtbRedirectConsole.Text)
     End Sub
 
@@ -83,7 +83,7 @@ Public Class Form1Tests
             {form.btnShowRunning, "enable password enablepass[\s\S]*interface GigabitEthernet0/1\s+description Uplink"},
             {form.btnVlan, "10\s+USERS\s+active\s+GigabitEthernet0/1\s"}}
         For Each reply As KeyValuePair(Of Button, String) In replies
-            form.txtClear.PerformClick()
+            form.btnClear.PerformClick()
             reply.Key.PerformClick()
             Assert.Matches(reply.Value, form.rtbRedirectConsole.Text)
         Next
@@ -93,7 +93,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub ConnectListsTheServersRoot()
         Dim form As Global.CiscoGUI.Form1 = StartOn("server")
-        form.Button1.PerformClick()
+        form.btnConnect.PerformClick()
         Assert.Matches(":/\$ ls\s(?=[\s\S]*\betc\b)(?=[\s\S]*\busr\b)", form.rtbRedirectConsole.Text)
     End Sub
 
@@ -104,7 +104,7 @@ Public Class Form1Tests
                              (form.txtPort, "", "Conversion from string"), (form.txtEnablePW, "wrong", "% Access denied")}
             Dim right As String = failure.Item1.Text
             failure.Item1.Text = failure.Item2
-            form.txtClear.PerformClick()
+            form.btnClear.PerformClick()
             form.btnVersion.PerformClick()
             failure.Item1.Text = right
             Assert.Contains(failure.Item3, form.rtbRedirectConsole.Text)
