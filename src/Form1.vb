@@ -213,7 +213,7 @@ Public Class Form1
 
             Finally
                 If (Not reader Is Nothing) Then
-                    CType(reader, IDisposable).Dispose()
+                    reader.Dispose()
                 End If
             End Try
     End Sub
